@@ -119,7 +119,7 @@ Public Class Form1
         ' Write Content to Log
         writer.Write(sLine)
         writer.Flush()
-        pb.Maximum = Ds.Tables(0).Rows.Count + 1
+        pb.Maximum = Ds.Tables(0).Columns.Count
         For Each aRow In Ds.Tables(0).Rows
             sLine = ""
             For Cou = 0 To Ds.Tables(0).Columns.Count - 1
