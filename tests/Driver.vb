@@ -2,7 +2,7 @@
 ' a button, and answers the modal box that the click opens.
 Friend Module Driver
 
-    Function ShowForm1() As Form
+    Function ShowForm1() As WindowsApplication1.Form1
         Dim Main As New WindowsApplication1.Form1
         Main.Show()
         Application.DoEvents()

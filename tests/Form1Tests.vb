@@ -1,11 +1,10 @@
 Imports System.IO
 
-
 Public Class Form1Tests
     Implements IDisposable
 
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-    Private ReadOnly Main As Form
+    Private ReadOnly Main As WindowsApplication1.Form1
 
     Public Sub New()
         ' The exports write into the current folder.
@@ -35,12 +34,11 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ExcelColNameTurnsColumnNumbersToLetters()
-        Dim Form1 As New WindowsApplication1.Form1
-        Assert.Equal("A", Form1.ExcelColName(1))
-        Assert.Equal("Z", Form1.ExcelColName(26))
-        Assert.Equal("AB", Form1.ExcelColName(28))
-        Assert.Equal("AZ", Form1.ExcelColName(52))
-        Assert.Equal("ZZ", Form1.ExcelColName(702))
+        Assert.Equal("A", Main.ExcelColName(1))
+        Assert.Equal("Z", Main.ExcelColName(26))
+        Assert.Equal("AB", Main.ExcelColName(28))
+        Assert.Equal("AZ", Main.ExcelColName(52))
+        Assert.Equal("ZZ", Main.ExcelColName(702))
     End Sub
 
     <Fact>
