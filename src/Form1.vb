@@ -103,7 +103,6 @@ Public Class Form1
         Dim writer As New IO.StreamWriter(IO.File.Create(F))
         Dim sLine As String = String.Empty
         Dim aRow As DataRow
-        Dim sVar As Char
         Dim strArray() As String
         Dim Cou As Integer
         Dim sHold As String
@@ -127,8 +126,6 @@ Public Class Form1
                 ' and "|" become spaces so a value cannot end the line or fake the pipe column
                 ' separator. For example, "a|b" is written as "a b | ".
                 sHold = ""
-                ' Set value to " " => Space
-                sVar = " "
                 ' Add Columns from One by One.
                 strArray = aRow(Cou).ToString.Split(" ")
                 ' The strArray() function will split and eliminat all space 
@@ -253,8 +250,6 @@ Public Class Form1
             lblCount.Text = ""
             Me.Refresh()
             ' Get last worksheet and paste the data.
-            ' Here created function will be used and set value to String.
-            sfinal = String.Empty
             ' Here ExcelColName() function will be used. We will pass ColumnCount and it will 
             ' return last exporting columns.
             sfinal = ExcelColName(tbl.Columns.Count)
