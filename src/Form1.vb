@@ -137,7 +137,7 @@ Public Class Form1
                     ' remove all spaces and create an array.
                     Dim Holdstr As String
                     ' Here i add the holdstr to remove all other characters and constant.
-                    Holdstr = strArray(iLoop).ToString.Replace(" ", " ").Replace(vbCr, " ").Replace(vbLf, " ").Replace(vbTab, " ").Replace("|", " ")
+                    Holdstr = strArray(iLoop).Replace(vbCr, " ").Replace(vbLf, " ").Replace(vbTab, " ").Replace("|", " ")
                     ' And finaly add to little to sHold.
                     sHold = sHold & Holdstr & " "
                 Next
