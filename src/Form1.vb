@@ -72,7 +72,7 @@ Public Class Form1
                 ' After 65500 data rows, writing moves to the second worksheet. PointerR is set to
                 ' 1 here and raised to 2 below, so that sheet's data also starts on row 2.
                 PointerR = 1
-                myxSht = myxlApp.Worksheets.Item(2)
+                MyxSht = myxlApp.Worksheets.Item(2)
             End If
             ' Set Cells Counter to First Column
             PointerC = 1
@@ -242,7 +242,7 @@ Public Class Form1
                 ' Set count so coming coloumn will be start at 0.
                 pb.Value = 0
                 ' Progress bar +1
-                pb1.value = pb1.value + 1
+                pb1.Value = pb1.Value + 1
             Next
             ' Set Progress bar to 0.
             pb.Value = 0
